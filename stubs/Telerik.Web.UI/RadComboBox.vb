@@ -164,6 +164,7 @@ Namespace Telerik.Web.UI
                 writer.RenderBeginTag(HtmlTextWriterTag.Div)
                 For Each item As RadComboBoxItem In Items
                     writer.AddAttribute(HtmlTextWriterAttribute.Title, item.ToolTip)
+                    writer.AddStyleAttribute(HtmlTextWriterStyle.WhiteSpace, "nowrap")
                     writer.RenderBeginTag(HtmlTextWriterTag.Label)
                     writer.AddAttribute(HtmlTextWriterAttribute.Type, "checkbox")
                     writer.AddAttribute(HtmlTextWriterAttribute.Name, UniqueID)
@@ -174,7 +175,7 @@ Namespace Telerik.Web.UI
                     writer.RenderEndTag()
                     writer.WriteEncodedText(item.Text)
                     writer.RenderEndTag()
-                    writer.WriteBreak()
+                    writer.Write(" ")
                 Next
             Else
                 writer.AddAttribute(HtmlTextWriterAttribute.Name, UniqueID)
