@@ -135,7 +135,7 @@ Namespace Telerik.Web.UI
         Protected Overrides Sub OnPreRender(e As EventArgs)
             MyBase.OnPreRender(e)
             ' Unticked boxes post nothing, so the page is asked to hand over the post data always.
-            Page.RegisterRequiresPostBack(Me)
+            If CheckBoxes Then Page.RegisterRequiresPostBack(Me)
         End Sub
 
         Public Function LoadPostData(postDataKey As String, postCollection As NameValueCollection) As Boolean Implements IPostBackDataHandler.LoadPostData
