@@ -164,7 +164,7 @@ Public Class passwords_shared_linkscript
         For l As Integer = SearchResultsListBox.Items.Count - 1 To 0 Step -1
 
             If SearchResultsListBox.Items(l).Selected = True Then
-                SelectedHostsListBox.Items.Add(SearchResultsListBox.SelectedItem)
+                SelectedHostsListBox.Items.Add(SearchResultsListBox.Items(l))
             End If
 
         Next
@@ -180,7 +180,7 @@ Public Class passwords_shared_linkscript
         For l As Integer = SelectedHostsListBox.Items.Count - 1 To 0 Step -1
 
             If SelectedHostsListBox.Items(l).Selected = True Then
-                SearchResultsListBox.Items.Add(SelectedHostsListBox.SelectedItem)
+                SearchResultsListBox.Items.Add(SelectedHostsListBox.Items(l))
             End If
 
         Next
