@@ -59,12 +59,6 @@ Namespace Telerik.Web.UI
         Public Property Sort As RadListBoxSort
         Public ReadOnly Property Items As New RadListBoxItemCollection(Me)
 
-        Public ReadOnly Property SelectedItem As RadListBoxItem
-            Get
-                Return Items.FirstOrDefault(Function(item) item.Selected)
-            End Get
-        End Property
-
         Public Sub SortItems()
             Items.SortByText()
         End Sub
