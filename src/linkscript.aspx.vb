@@ -83,7 +83,7 @@ Public Class passwords_shared_linkscript
         Dim strError As String = ""
         Dim intItemCount As Int32 = 0
         Dim dt As New DataTable
-        Dim strPreviousHostType As String = ""
+        Dim strPreviousOperatingSystem As String = ""
         Dim strMachines As String = ""
 
         OperatingSystems.Items.Clear()
@@ -99,7 +99,7 @@ Public Class passwords_shared_linkscript
                 ' Only adjacent rows with the same name are collapsed, so this relies on the query
                 ' returning rows grouped by operating system. Rows that alternate between names
                 ' would each add an item.
-                If strPreviousHostType <> dr("OperatingSystem").ToString Then
+                If strPreviousOperatingSystem <> dr("OperatingSystem").ToString Then
 
                     Dim item As New RadComboBoxItem()
                     item.Text = dr("OperatingSystem").ToString
@@ -114,7 +114,7 @@ Public Class passwords_shared_linkscript
 
                 End If
 
-                strPreviousHostType = dr("OperatingSystem").ToString
+                strPreviousOperatingSystem = dr("OperatingSystem").ToString
 
             Next
 
