@@ -241,50 +241,50 @@ Public Class passwords_shared_linkscript
         ' list stay there.
         SearchResultsListBox.Items.Clear()
 
-        Dim strHostType As String = ""
+        Dim strOperatingSystem As String = ""
 
-        Dim Checked As IList(Of RadComboBoxItem) = OperatingSystems.CheckedItems
-        Dim listCount As Int32 = 1
+        Dim CheckedOperatingSystems As IList(Of RadComboBoxItem) = OperatingSystems.CheckedItems
+        Dim operatingSystemCount As Int32 = 1
 
         ' Builds a comma list with no trailing comma. For example, checked "A", "B", "C" gives
         ' "A,B,C", one checked item gives "A", and none gives "".
-        If Checked.Count <> 0 Then
+        If CheckedOperatingSystems.Count <> 0 Then
 
-            For Each item As RadComboBoxItem In Checked
-                If listCount <> Checked.Count Then
-                    strHostType = strHostType & item.Text & ","
+            For Each item As RadComboBoxItem In CheckedOperatingSystems
+                If operatingSystemCount <> CheckedOperatingSystems.Count Then
+                    strOperatingSystem = strOperatingSystem & item.Text & ","
                 Else
-                    strHostType = strHostType & item.Text
+                    strOperatingSystem = strOperatingSystem & item.Text
                 End If
-                listCount = listCount + 1
+                operatingSystemCount = operatingSystemCount + 1
             Next
 
         End If
 
         Dim strDatabaseServerType As String = ""
-        Dim listCount3 As Int32 = 1
+        Dim databaseServerTypeCount As Int32 = 1
 
-        Dim Checked2 As IList(Of RadComboBoxItem) = DatabaseServerType.CheckedItems
+        Dim CheckedDatabaseServerTypes As IList(Of RadComboBoxItem) = DatabaseServerType.CheckedItems
 
 
-        If Checked2.Count <> 0 Then
+        If CheckedDatabaseServerTypes.Count <> 0 Then
 
-            For Each item As RadComboBoxItem In Checked2
+            For Each item As RadComboBoxItem In CheckedDatabaseServerTypes
 
-                If listCount3 <> Checked2.Count Then
+                If databaseServerTypeCount <> CheckedDatabaseServerTypes.Count Then
                     strDatabaseServerType = strDatabaseServerType & item.Text & ","
                 Else
                     strDatabaseServerType = strDatabaseServerType & item.Text
                 End If
 
-                listCount3 = listCount3 + 1
+                databaseServerTypeCount = databaseServerTypeCount + 1
             Next
 
         End If
 
         ' The host type is passed by its display text, not its ID. Results are limited to the
         ' session's site.
-        Dim dt As DataTable = Passwordstate.Host.QueryHosts("", HostName.Text, HostTypes.SelectedItem.Text, strHostType, strDatabaseServerType, False, Session("SiteID"))
+        Dim dt As DataTable = Passwordstate.Host.QueryHosts("", HostName.Text, HostTypes.SelectedItem.Text, strOperatingSystem, strDatabaseServerType, False, Session("SiteID"))
 
         For Each dr As DataRow In dt.Rows
 
