@@ -211,13 +211,13 @@ Public Class passwords_shared_linkscript
             ' One reset task is saved per host in the selected list.
             For i As Integer = SelectedHostsListBox.Items.Count - 1 To 0 Step -1
 
-                Dim HostName As String = SelectedHostsListBox.Items(i).Value
-                Dim HostID As String = SelectedHostsListBox.Items(i).Text
+                Dim HostID As String = SelectedHostsListBox.Items(i).Value
+                Dim HostName As String = SelectedHostsListBox.Items(i).Text
 
                 If DependencyType.SelectedValue <> "Ignore" Then
-                    Passwordstate.ResetTask.AddResetTask(DependencyType.SelectedValue, DependencyName.Text, HostName, HostID, Session("PasswordListID"), Session("PasswordID"), Scripts.SelectedValue, Scripts.SelectedItem.Text, Session("TreePathUserName"))
+                    Passwordstate.ResetTask.AddResetTask(DependencyType.SelectedValue, DependencyName.Text, HostID, HostName, Session("PasswordListID"), Session("PasswordID"), Scripts.SelectedValue, Scripts.SelectedItem.Text, Session("TreePathUserName"))
                 Else
-                    Passwordstate.ResetTask.AddResetTask("", "", HostName, HostID, Session("PasswordListID"), Session("PasswordID"), Scripts.SelectedValue, Scripts.SelectedItem.Text, Session("TreePathUserName"))
+                    Passwordstate.ResetTask.AddResetTask("", "", HostID, HostName, Session("PasswordListID"), Session("PasswordID"), Scripts.SelectedValue, Scripts.SelectedItem.Text, Session("TreePathUserName"))
                 End If
 
             Next
