@@ -33,10 +33,8 @@ Public Class passwords_shared_linkscript
 
     Public Sub QueryHostTypes()
 
-        Dim strError As String = ""
         Dim intItemCount As Int32 = 0
         Dim dt As New DataTable
-        Dim strMachines As String = ""
 
         dt = Passwordstate.HostType.QueryHostTypes(New String() {""})
 
@@ -80,11 +78,9 @@ Public Class passwords_shared_linkscript
     ''' </summary>
     Public Sub QueryOperatingSystems(ByVal HostTypeID As String)
 
-        Dim strError As String = ""
         Dim intItemCount As Int32 = 0
         Dim dt As New DataTable
         Dim strPreviousOperatingSystem As String = ""
-        Dim strMachines As String = ""
 
         OperatingSystems.Items.Clear()
         dt = Passwordstate.OperatingSystem.QueryOperatingSystems(HostTypeID, "")
