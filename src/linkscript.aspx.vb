@@ -39,7 +39,7 @@ Public Class passwords_shared_linkscript
         dt = Passwordstate.HostType.QueryHostTypes(New String() {""})
 
         If dt.Rows.Count = 0 Then
-            Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod.Name.ToString
+            Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod.Name
             ' Passing False does not end the response, so the method carries on. The table is
             ' still disposed and the "All Host Types" entry is still added before the redirect
             ' takes effect.
@@ -86,7 +86,7 @@ Public Class passwords_shared_linkscript
         dt = Passwordstate.OperatingSystem.QueryOperatingSystems(HostTypeID, "")
 
         If dt.Rows.Count = 0 Then
-            Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod.Name.ToString
+            Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod.Name
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
 
